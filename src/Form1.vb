@@ -6,11 +6,13 @@ Public Class Form1
 
         ' The False argument overwrites any earlier message left in c:\ex\enct.txt.
         My.Computer.FileSystem.WriteAllText("c:\ex\enct.txt", text2, False)
-        Process.Start("c:\ex\enct.bat")
+        Using p As Process = Process.Start("c:\ex\enct.bat")
+            p.WaitForExit()
+        End Using
         MessageBox.Show("Save File", "Encryption Sucess", MessageBoxButtons.OK)
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            ' c:\ex\ok.txt is also where the decrypt handler writes its input, so its content
-            ' depends on which handler ran last.
+            ' c:\ex\ok.txt is also where the decrypt handler writes its input; enct.bat, waited for
+            ' above, has just written its output over it.
             text1 = My.Computer.FileSystem.ReadAllText("c:\ex\ok.txt")
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, text1, False)
         End If
@@ -24,7 +26,9 @@ Public Class Form1
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         text2 = My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName)
         My.Computer.FileSystem.WriteAllText("c:\ex\ok.txt", text2, False)
-        Process.Start("c:\ex\dnct.bat")
+        Using p As Process = Process.Start("c:\ex\dnct.bat")
+            p.WaitForExit()
+        End Using
         MessageBox.Show("Save File", "Decryption Scuess", MessageBoxButtons.OK)
         RichTextBox1.Text = Nothing
         ' Neither handler writes c:\ex\dk.txt; its content comes from outside this form.

@@ -41,12 +41,10 @@ Public Class WindowTests
         Return parent.Controls.OfType(Of T)().Concat(parent.Controls.Cast(Of Control)().SelectMany(Function(c) Descendants(Of T)(c)))
     End Function
 
-    ' Clicks the button and answers the dialogs that its handler shows, as a user would: a message box
-    ' once the tool has written toolOutput (the wait that the handler leaves to the user), each file
-    ' dialog with the next of paths, Nothing meaning Cancel.
-    Private Shared Sub ClickAnswering(button As ToolStripItem, toolOutput As String, ParamArray paths As String())
+    ' Clicks the button and answers the dialogs that its handler shows, as a quick user would: a message
+    ' box with OK at once, each file dialog with the next of paths, Nothing meaning Cancel.
+    Private Shared Sub ClickAnswering(button As ToolStripItem, ParamArray paths As String())
         Dim answers As New Queue(Of String)(paths)
-        Dim deadline = DateTime.Now.AddSeconds(30)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
@@ -61,7 +59,7 @@ Public Class WindowTests
                             Descendants(Of ComboBox)(dialog).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
                             buttons.First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
                         End If
-                    ElseIf ok IsNot Nothing AndAlso ((File.Exists(toolOutput) AndAlso New FileInfo(toolOutput).Length > 0) OrElse DateTime.Now > deadline) Then
+                    ElseIf ok IsNot Nothing Then
                         ok.PerformClick()
                     End If
                 Next
@@ -101,14 +99,14 @@ Public Class WindowTests
         Dim cipherFile = Path.GetFullPath("message.enc"), plainFile = Path.GetFullPath("message.txt")
         TextBox(main).Text = plain
 
-        ClickAnswering(ToolButton(main, "Encrypt"), "c:\ex\ok.txt", cipherFile)
+        ClickAnswering(ToolButton(main, "Encrypt"), cipherFile)
         Dim cipher = File.ReadAllText(cipherFile)
         Assert.NotEmpty(cipher.Trim())
         Assert.DoesNotContain("first line", cipher)
         Assert.DoesNotContain("second line", cipher)
 
         TextBox(main).Text = ""
-        ClickAnswering(ToolButton(main, "Decrypt"), "c:\ex\dk.txt", cipherFile, plainFile)
+        ClickAnswering(ToolButton(main, "Decrypt"), cipherFile, plainFile)
         Assert.Equal(plain, TextBox(main).Text)
         Assert.Equal(plain, File.ReadAllText(plainFile))
     End Sub
@@ -119,7 +117,7 @@ Public Class WindowTests
         File.WriteAllText("c:\ex\ok.txt", "earlier cipher text")
         TextBox(main).Text = "typed text"
 
-        ClickAnswering(ToolButton(main, "Decrypt"), Nothing, {Nothing})
+        ClickAnswering(ToolButton(main, "Decrypt"), {Nothing})
 
         Assert.Equal("typed text", TextBox(main).Text)
         Assert.Equal("earlier cipher text", File.ReadAllText("c:\ex\ok.txt"))
